@@ -2,7 +2,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         '電線データ（SetDtTp の順にカンマ区切り、1行1電線）を読み込む
-        Dim Rows() As String = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "SetDt.txt"))
+        Dim Rows() As String = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SetDt.txt"))
         N = Rows.Length
         ReDim SetDt(N - 1)
         For I As Integer = 0 To N - 1
