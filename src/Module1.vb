@@ -27,7 +27,7 @@ Friend Module Module1
         Dim TK As Single = SetDt(Siz).Gyuryo * 9.8
         Dim Tf As Single
         ' Hei picks the load case and also indexes Ltmp, so only 0 or 1 is valid.
-        If Hei = 1S Then
+        If Hei = 1 Then
             ' Wind load on the diameter in metres, e.g. Gaikei 20 mm gives 0.02 × 490 = 9.8 N/m.
             Tf = SetDt(Siz).Gaikei / 1000.0F * 490.0F
         Else
@@ -41,13 +41,12 @@ Friend Module Module1
         Su = Tu / SetDt(Siz).Danmenseki
         Dim Wa As Single = SetDt(Siz).Gyuryo / SetDt(Siz).Danmenseki
         W = Su - (Kh * Wa) ^ 2 * Span ^ 2 * Ey / 24.0# / Su ^ 2
-        W2 = (1 * Wa) ^ 2 * Span ^ 2 * Ey / 24.0#
-        W3 = SetDt(Siz).Boutyou / 1000000.0F * (-Ltmp(CShort(Hei)) + Temp) * Ey
-        Tb = (W - W3)
+        W2 = Wa ^ 2 * Span ^ 2 * Ey / 24.0#
+        W3 = SetDt(Siz).Boutyou / 1000000.0F * (-Ltmp(Hei) + Temp) * Ey
+        Tb = W - W3
         Ta = CSng(f2(W2, Tb))
         ' Ta is a stress, so multiplying by area turns it back into tension.
         Kosyu = Ta * SetDt(Siz).Danmenseki
-        On Error GoTo 0
     End Function
 
     Public Function Otusyu() As Single
@@ -64,13 +63,12 @@ Friend Module Module1
         Su = Tu / SetDt(Siz).Danmenseki
         Dim Wa As Single = SetDt(Siz).Gyuryo / SetDt(Siz).Danmenseki
         W = Su - (Kh * Wa) ^ 2 * Span ^ 2 * Ey / 24.0# / Su ^ 2
-        W2 = (1 * Wa) ^ 2 * Span ^ 2 * Ey / 24.0#
+        W2 = Wa ^ 2 * Span ^ 2 * Ey / 24.0#
         ' The ice case always uses the reference temperature in Ltmp(1).
-        W3 = SetDt(Siz).Boutyou / 1000000.0F * (-Ltmp(1S) + Temp) * Ey
-        Tb = (W - W3)
+        W3 = SetDt(Siz).Boutyou / 1000000.0F * (-Ltmp(1) + Temp) * Ey
+        Tb = W - W3
         Ta = CSng(f2(W2, Tb))
         Otusyu = Ta * SetDt(Siz).Danmenseki
-        On Error GoTo 0
     End Function
 
     ''' <summary>
