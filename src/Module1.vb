@@ -18,7 +18,7 @@ Friend Module Module1
     Public Line_4(7) As Line
 
 
-    Public Function Kosyu(ByRef Hei As Short) As Single
+    Public Function Kosyu(ByVal Hei As Short) As Single
         Dim W, W2, W3, Ta, Tb, Ey, Su, Kh, Tu, Tg As Single
         'TK          （ton/km *  kgf）→（N/m *  9.8） 鉄塔間の導体自重（N/m）
         'Ey          弾性係数 （kgf/mm2 * 1000)/9.8
@@ -55,7 +55,8 @@ Friend Module Module1
         Dim Tl As Single
         ' Ice adds 12 mm to the diameter that catches the wind.
         Dim Tf As Single = (SetDt(Siz).Gaikei + 12.0F) / 1000.0F * 490.0F
-        Tl = 16.964600801467896 * (SetDt(Siz).Gaikei + 6.0F) * 0.001 * 9.8
+        ' 6 mm of ice at 0.9 g/cm3 weighs 0.9 × π × 6 × (Gaikei + 6) g/m.
+        Tl = 5.4 * Pi * (SetDt(Siz).Gaikei + 6.0F) * 0.001 * 9.8
         Tg = Math.Sqrt((TK + Tl) ^ 2 + Tf ^ 2)
         Kh = Tg / TK
         Ey = SetDt(Siz).Yang * 1000.0F / 9.8
@@ -75,7 +76,7 @@ Friend Module Module1
     ''' Solves K^2(K - K_atE) = M for K. It doubles K from 10 until the cubic exceeds M, then moves
     ''' K by halving steps until the residual is under 0.001.
     ''' </summary>
-    Public Function f2(ByRef M As Single, ByRef K_atE As Single) As Double
+    Public Function f2(ByVal M As Single, ByVal K_atE As Single) As Double
         'M K_atE Eは共に既知
         Dim K, K_tatE As Double
         Dim dM As Single
